@@ -225,7 +225,6 @@ Partial Class Form1
         Me.btnGetDigits.TabIndex = 4
         Me.btnGetDigits.Text = "GetDigits"
         Me.btnGetDigits.UseVisualStyleBackColor = True
-        Me.btnGetDigits.Visible = False
         '
         'btnDesligaRing
         '

@@ -108,6 +108,26 @@ Public Class Form1
 
     End Function
 
+    ''' <summary>
+    ''' Adds one line to the log naming the port and the text, and keeps the newest line in view.
+    ''' </summary>
+    Public Sub MostraStatus(ByVal nPorta As Int32, ByVal strTexto As String)
+        memStatus.AppendText("Porta " & nPorta.ToString & ": " & strTexto & vbCrLf)
+        memStatus.SelectionStart = memStatus.TextLength
+        memStatus.ScrollToCaret()
+    End Sub
+
+    ''' <summary>
+    ''' Logs the text with the outcome of a library return code: success for 0, else the code.
+    ''' </summary>
+    Public Sub MostraRetorno(ByVal nPorta As Int32, ByVal nRet As Int32, ByVal strTexto As String)
+        If nRet = 0 Then
+            MostraStatus(nPorta, strTexto & "- Sucesso")
+        Else
+            MostraStatus(nPorta, strTexto & "- Erro.nRet " & nRet.ToString)
+        End If
+    End Sub
+
     Private Sub btnLimpaLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpaLog.Click
         memStatus.Text = ""
     End Sub
@@ -681,7 +701,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnAfterDial(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnAfterDialEvent)
+    Private Sub vlib_OnAfterDial(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnAfterDialEvent) Handles vlib.OnAfterDial
 
         Dim nRet As Int16
 
@@ -723,7 +743,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnAudioSignalDetected(sender As System.Object, e As AxvoicerlibLib._DvoicerlibEvents_OnAudioSignalDetectedEvent)
+    Private Sub vlib_OnAudioSignalDetected(sender As System.Object, e As AxvoicerlibLib._DvoicerlibEvents_OnAudioSignalDetectedEvent) Handles vlib.OnAudioSignalDetected
 
         If chkMostraEventosAudio.Checked Then
             MostraStatus(e.port, "(OnAudioSignalDetected) -> Audio - " + Hex(e.signalCode))
@@ -731,7 +751,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnCallerID(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnCallerIDEvent)
+    Private Sub vlib_OnCallerID(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnCallerIDEvent) Handles vlib.OnCallerID
 
         Dim strNome As String
         strNome = vlib.GetNameID(e.port)
@@ -740,7 +760,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnDigitDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnDigitDetectedEvent)
+    Private Sub vlib_OnDigitDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnDigitDetectedEvent) Handles vlib.OnDigitDetected
 
         ' On FXS ports, each detected digit is followed by the same GenerateMF call used on
         ' hang-up and when a ringing phone is answered.
@@ -755,7 +775,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnDigitsReceived(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnDigitsReceivedEvent)
+    Private Sub vlib_OnDigitsReceived(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnDigitsReceivedEvent) Handles vlib.OnDigitsReceived
 
         Select Case e.status
 
@@ -782,32 +802,32 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnErrorDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnErrorDetectedEvent)
+    Private Sub vlib_OnErrorDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnErrorDetectedEvent) Handles vlib.OnErrorDetected
 
         MostraStatus(e.card, "(OnErrorDetected) -> Erro código: " + e.errorCode.ToString)
 
     End Sub
 
-    Private Sub vlib_OnFaxDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnFaxDetectedEvent)
+    Private Sub vlib_OnFaxDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnFaxDetectedEvent) Handles vlib.OnFaxDetected
 
         MostraStatus(e.port, "(OnFaxDetected) -> Detectou Fax")
 
     End Sub
 
-    Private Sub vlib_OnFlashDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnFlashDetectedEvent)
+    Private Sub vlib_OnFlashDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnFlashDetectedEvent) Handles vlib.OnFlashDetected
 
         MostraStatus(e.port, "(OnFlashDetected) -> Detectou Flash")
 
     End Sub
 
-    Private Sub vlib_OnLineOff(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnLineOffEvent)
+    Private Sub vlib_OnLineOff(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnLineOffEvent) Handles vlib.OnLineOff
 
         MostraStatus(e.port, "(OnLineOff) -> Desligou o Fone (Aparelho)")
         vlib.GenerateMF(e.port, 0, 0)
 
     End Sub
 
-    Private Sub vlib_OnLineReady(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnLineReadyEvent)
+    Private Sub vlib_OnLineReady(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnLineReadyEvent) Handles vlib.OnLineReady
 
         MostraStatus(e.port, "(OnLineReady) -> Pegou o Fone (Aparelho)")
 
@@ -822,13 +842,13 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnPlayStart(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnPlayStartEvent)
+    Private Sub vlib_OnPlayStart(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnPlayStartEvent) Handles vlib.OnPlayStart
 
         MostraStatus(e.port, "(OnPlayStart) -> Iniciando Playback")
 
     End Sub
 
-    Private Sub vlib_OnPlayStop(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnPlayStopEvent)
+    Private Sub vlib_OnPlayStop(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnPlayStopEvent) Handles vlib.OnPlayStop
 
         Select Case e.stopStatus
 
@@ -847,19 +867,19 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnRecording(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRecordingEvent)
+    Private Sub vlib_OnRecording(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRecordingEvent) Handles vlib.OnRecording
 
         MostraStatus(e.port, "(OnRecording) -> Gravando " + e.elapsedTime.ToString + " segundos")
 
     End Sub
 
-    Private Sub vlib_OnRecordStart(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRecordStartEvent)
+    Private Sub vlib_OnRecordStart(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRecordStartEvent) Handles vlib.OnRecordStart
 
         MostraStatus(e.port, "(OnRecordStart) -> Gravando no Arquivo " + txtArquivoAudio.Text)
 
     End Sub
 
-    Private Sub vlib_OnRecordStop(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRecordStopEvent)
+    Private Sub vlib_OnRecordStop(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRecordStopEvent) Handles vlib.OnRecordStop
 
         Select Case e.stopStatus
 
@@ -885,7 +905,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub vlib_OnRingDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRingDetectedEvent)
+    Private Sub vlib_OnRingDetected(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnRingDetectedEvent) Handles vlib.OnRingDetected
 
         ' Counts rings per port since the last driver start or ring stop. This handler never
         ' resets the count.
