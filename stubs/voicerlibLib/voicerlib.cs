@@ -252,13 +252,14 @@ namespace voicerlibLib
             return r;
         }
 
-        /// <summary>OnAfterDial follows once the digits are sent, a tenth of a second each.</summary>
+        /// <summary>Keeps the number; OnAfterDial follows once it is sent, a tenth of a second a digit.</summary>
         public short Dial(short port, string number, short pause, short option)
         {
             short r = Check(port);
             if (r == 0 && number.Any(c => DialDigits.IndexOf(c) < 0)) r = ErrDigit;
-            if (r == 0) After(100 * number.Length, false, () => Raise(s => s.OnAfterDial(port)));
-            return r;
+            if (r != 0) return r;
+            After(100 * number.Length, false, () => Raise(s => s.OnAfterDial(port)));
+            return Keep(port, "Dial", number);
         }
 
         public short Flash(short port, short time, short pause) { return Keep(port, "Flash", time, pause); }
