@@ -110,16 +110,6 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub IniciaRingSkipsTheCallerIdWhenItsBoxIsEmpty()
-        f = Abre()
-        f.txtCanal.Value = 6
-        f.txtBinaDTMF.Text = ""
-        f.btnIniciaRing.PerformClick()
-        Assert.Null(Board.Setting(6, "Dial"))
-        Assert.Equal("1", Board.Setting(6, "Ring"))
-    End Sub
-
-    <Fact>
     Public Sub AtendeAndDesligaPickUpAndHangUp()
         f = Abre()
         f.txtCanal.Value = 2
@@ -381,11 +371,13 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub TheRingingFlagChoosesTheToneOnAnswer()
+    Public Sub AnEmptyCallerIdBoxIsSkippedAndTheRingingFlagChoosesTheToneOnAnswer()
         f = Abre()
         f.txtCanal.Value = 6
         f.txtBinaDTMF.Text = ""
         f.btnIniciaRing.PerformClick()
+        Assert.Null(Board.Setting(6, "Dial"))
+        Assert.Equal("1", Board.Setting(6, "Ring"))
         Board.LiftHandset(6)
         Assert.Equal("0 0", Board.Setting(6, "MF"))
         Assert.Null(Board.Setting(6, "Ring"))
