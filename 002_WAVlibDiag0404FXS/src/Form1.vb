@@ -24,10 +24,10 @@ Public Class Form1
     Public nCanal(81) As Int32
     Public nContaRing(81) As Int32
     ''' <summary>
-    ''' Indexed by port number; the declared bound gives indices 0..50. Set to 1 while a ring
+    ''' Indexed by port number; the declared bound gives indices 0..81. Set to 1 while a ring
     ''' started from this form is active.
     ''' </summary>
-    Public nRinging(50) As Int32
+    Public nRinging(81) As Int32
 
     ''' <summary>
     ''' Sets the screen up for a running driver: enables the command groups and restores every entry

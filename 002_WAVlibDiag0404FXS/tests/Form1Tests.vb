@@ -409,6 +409,18 @@ Public Class Form1Tests
             Assert.Equal(1D, f.txtCanal.Minimum)
             Assert.Equal("cp_default.cfg", Board.Setting(1, "CallProgress"))
             Assert.Equal("cp_default.cfg", Board.Setting(3, "CallProgress"))
+            Fecha(f)
+
+            Dim outra As New Card(1234, 1, FXS, FXS, FXS, FXS, FXS, FXS, FXS, FXS)
+            Board.Layout = {outra, outra, outra, outra, outra, outra, New Card(22032, 1, FXO, FXO, FXO, FXO, FXS, FXS, FXS, FXS)}
+            f = Abre()
+            Assert.Equal("Último Canal da Placa VB0404FX = 56", f.lblCanalFinal.Text)
+            Assert.Equal("cp_default.cfg", Board.Setting(56, "CallProgress"))
+            f.txtCanal.Value = 55
+            f.txtBinaDTMF.Text = ""
+            f.btnIniciaRing.PerformClick()
+            Board.LiftHandset(55)
+            Assert.Equal("0 0", Board.Setting(55, "MF"))
         Finally
             Board.Layout = padrao
         End Try
