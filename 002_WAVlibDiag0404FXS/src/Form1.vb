@@ -442,13 +442,13 @@ Public Class Form1
                     ' Return code 1120 gets its own warning about an outdated configuration file.
                     ' Any other nonzero code is logged as a failure to create call progress.
                     If nRet = 1120 Then
-                        MostraStatus(nPortas, "ATENCAO: O arquivo de configuraçao " & cbArquivoCP.SelectedIndex & " está desatualizado e pode causar mal funcionamento do callprogress. nRet: " & nRet.ToString)
+                        MostraStatus(nPortas, "ATENCAO: O arquivo de configuraçao " & cbArquivoCP.Text & " está desatualizado e pode causar mal funcionamento do callprogress. nRet: " & nRet.ToString)
                     Else
                         MostraStatus(nPortas, "Erro ao criar supervisão de linha. nRet: " & nRet.ToString)
                     End If
 
                 Else
-                    MostraStatus(nPortas, "Supervisão de linha 'criado' com sucesso usando " & cbArquivoCP.SelectedIndex)
+                    MostraStatus(nPortas, "Supervisão de linha 'criado' com sucesso usando " & cbArquivoCP.Text)
                 End If
 
             Next nPortas
@@ -711,15 +711,15 @@ Public Class Form1
 
             MostraStatus(e.port, "(OnAfterDial) -> Enviou CallerID(Bina)")
 
-            nRet = vlib.SetRing(nPortaEmUso, 1, 1)
+            nRet = vlib.SetRing(e.port, 1, 1)
 
             If nRet <> 0 Then
 
-                MostraStatus(nPortaEmUso, "(OnAfterDial) -> Erro ao iniciar ring.nRet " & nRet.ToString)
+                MostraStatus(e.port, "(OnAfterDial) -> Erro ao iniciar ring.nRet " & nRet.ToString)
 
             Else
 
-                MostraStatus(nPortaEmUso, "(OnAfterDial) -> Iniciou ring com sucesso! ")
+                MostraStatus(e.port, "(OnAfterDial) -> Iniciou ring com sucesso! ")
 
 
             End If
