@@ -318,7 +318,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub NumericUpDown1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCanal.Click
+    Private Sub txtCanal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCanal.Click
 
     End Sub
 
@@ -330,7 +330,7 @@ Public Class Form1
         Dim nPars As Integer
         Dim Counter As Integer
         Dim nPortas As Integer
-        Dim strVersion As String = ""
+        Dim strInfo As String = ""
         Dim nPtr As IntPtr
         ' A 300-byte unmanaged buffer receives each card's info string. PtrToStringAnsi reads up
         ' to the first zero byte, so the library's text must end within the buffer. The buffer is
@@ -456,8 +456,8 @@ Public Class Form1
             ' Card numbers start at 1, as port numbers do.
             For nPars = 1 To vlib.GetCardsCount()
                 vlib.GetCardInfo(nPars, nPtr)
-                strVersion = System.Runtime.InteropServices.Marshal.PtrToStringAnsi(nPtr)
-                MostraStatus(nPars, "Info:" + strVersion)
+                strInfo = System.Runtime.InteropServices.Marshal.PtrToStringAnsi(nPtr)
+                MostraStatus(nPars, "Info:" + strInfo)
             Next nPars
 
             Dim nInterface As Int32
@@ -1162,8 +1162,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Click is raised after the check state toggles, so Checked already holds the new state. Only
-    ''' ports whose GetPortInterface value is 2 are touched, across all ports rather than the
-    ''' board's range.
+    ''' FXO ports are touched, across all ports rather than the board's range.
     ''' </summary>
     Private Sub chkHabilitaFSK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHabilitaFSK.Click
 
@@ -1171,13 +1170,13 @@ Public Class Form1
 
         If Not chkHabilitaFSK.Checked Then
             For Counter = 1 To vlib.GetPortsCount()
-                If vlib.GetPortInterface(Counter) = 2 Then
+                If vlib.GetPortInterface(Counter) = dvoicerlibInterface.iFXO Then
                     vlib.EnableFSKDetection(Counter, 0, 0)
                 End If
             Next
         Else
             For Counter = 1 To vlib.GetPortsCount()
-                If vlib.GetPortInterface(Counter) = 2 Then
+                If vlib.GetPortInterface(Counter) = dvoicerlibInterface.iFXO Then
                     vlib.EnableFSKDetection(Counter, 1, 0)
                 End If
             Next
