@@ -753,9 +753,7 @@ Public Class Form1
 
     Private Sub vlib_OnCallerID(ByVal sender As System.Object, ByVal e As AxvoicerlibLib._DvoicerlibEvents_OnCallerIDEvent) Handles vlib.OnCallerID
 
-        Dim strNome As String
-        strNome = vlib.GetNameID(e.port)
-        MostraStatus(e.port, "(OnCallerID) -> CallerID: " + e.number + " - Nome:" + strNome)
+        MostraStatus(e.port, "(OnCallerID) -> CallerID: " + e.number + " - Nome:" + vlib.GetNameID(e.port))
 
 
     End Sub
@@ -952,7 +950,6 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim strVersao As String = " "
-        Dim nRet As Int16
 
         ' The form starts with the driver controls disabled; the start button and the log stay
         ' usable.
@@ -961,10 +958,10 @@ Public Class Form1
         ' One 300-byte buffer serves both version queries. Per the log labels, the second argument
         ' selects DLL (0) or OCX (1). The buffer is freed once, after both reads.
         nPtr = System.Runtime.InteropServices.Marshal.AllocHGlobal(300)
-        nRet = vlib.GetLibVersion(nPtr, 0)
+        vlib.GetLibVersion(nPtr, 0)
         strVersao = System.Runtime.InteropServices.Marshal.PtrToStringAnsi(nPtr)
         MostraStatus(0, "(OnFormLoad) - Versao Lib DLL:" + strVersao)
-        nRet = vlib.GetLibVersion(nPtr, 1)
+        vlib.GetLibVersion(nPtr, 1)
         strVersao = System.Runtime.InteropServices.Marshal.PtrToStringAnsi(nPtr)
         MostraStatus(0, "(OnFormLoad) - Versao Lib OCX:" + strVersao)
         System.Runtime.InteropServices.Marshal.FreeHGlobal(nPtr)
